@@ -40,4 +40,13 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+        Friend ReadOnly Property Settings() As Global.DPConvert.My.MySettings
+            Get
+                Return Global.DPConvert.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
