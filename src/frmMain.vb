@@ -226,6 +226,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddGLAccounts.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -235,6 +236,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "GLTransactions.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
     End Sub
 
     Private Sub buttonAPVendors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAPVendors.Click
@@ -243,6 +245,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddVendors.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -252,6 +255,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "APAddOpenItems.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -261,6 +265,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddCustomers.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -270,6 +275,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "ARAddOpenItems.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -279,6 +285,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddInventory.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -288,6 +295,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMCostLayers.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -297,6 +305,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMBillOfMaterials.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
     Private Sub buttonIMMultiUOM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonIMMultiUOM.Click
@@ -305,6 +314,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMMultiUOM.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
@@ -314,6 +324,7 @@ Public Class frmMain
         myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddEmployees.vbs" & Chr(34)
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
+        myProcess.Dispose()
 
     End Sub
 
