@@ -24,7 +24,7 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.buttonViewTemplates = New System.Windows.Forms.Button
         Me.buttonBrowse = New System.Windows.Forms.Button
         Me.buttonCancel = New System.Windows.Forms.Button
         Me.buttonSave = New System.Windows.Forms.Button
@@ -67,7 +67,7 @@ Partial Class frmMain
         '
         Me.GroupBox1.Controls.Add(Me.textboxAccountingDate)
         Me.GroupBox1.Controls.Add(Me.Label8)
-        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Controls.Add(Me.buttonViewTemplates)
         Me.GroupBox1.Controls.Add(Me.buttonBrowse)
         Me.GroupBox1.Controls.Add(Me.buttonCancel)
         Me.GroupBox1.Controls.Add(Me.buttonSave)
@@ -92,14 +92,14 @@ Partial Class frmMain
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Configuration:"
         '
-        'Button1
+        'buttonViewTemplates
         '
-        Me.Button1.Location = New System.Drawing.Point(466, 241)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(116, 23)
-        Me.Button1.TabIndex = 18
-        Me.Button1.Text = "View Templates"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.buttonViewTemplates.Location = New System.Drawing.Point(466, 241)
+        Me.buttonViewTemplates.Name = "buttonViewTemplates"
+        Me.buttonViewTemplates.Size = New System.Drawing.Size(116, 23)
+        Me.buttonViewTemplates.TabIndex = 18
+        Me.buttonViewTemplates.Text = "View Templates"
+        Me.buttonViewTemplates.UseVisualStyleBackColor = True
         '
         'buttonBrowse
         '
@@ -443,7 +443,7 @@ Partial Class frmMain
     Friend WithEvents buttonPREmployees As System.Windows.Forms.Button
     Friend WithEvents buttonIMMultiUOM As System.Windows.Forms.Button
     Friend WithEvents buttonClose As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents buttonViewTemplates As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents buttonHelpFile As System.Windows.Forms.Button
     Friend WithEvents textboxAccountingDate As System.Windows.Forms.TextBox
