@@ -149,7 +149,6 @@ Public Class frmMain
     Private Sub LoadConfig()
         Dim objDocument
         Dim objSettings
-        Dim objVar As Exception
         If Not IO.File.Exists(ConfigName) Then
             objDocument = CreateObject("Msxml2.DOMDocument")
             objDocument.resolveExternals = False
@@ -170,7 +169,7 @@ Public Class frmMain
         ' and the rest of the settings still load.
         Try
             textboxAccountingDate.Text = objSettings.getAttribute("AccountingDate")
-        Catch objVar
+        Catch
         End Try
         If Len(textboxHostname.Text) = 0 Or Len(textboxPortNumber.Text) = 0 Or Len(textboxCompanyID.Text) = 0 Then
             ConfigOK = False
@@ -210,8 +209,7 @@ Public Class frmMain
         OpenFileDialog1.DefaultExt = "*.xls;*.xlsx"
         ' BaseDirectory ends with a path separator, so "templates" is appended directly to it.
         OpenFileDialog1.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() & "templates"
-        Dim x = OpenFileDialog1.ShowDialog
-        If x = Windows.Forms.DialogResult.OK Then
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Opens the chosen template in the program the shell associates with its file type.
             Process.Start(OpenFileDialog1.FileName)
         End If
