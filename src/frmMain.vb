@@ -221,7 +221,7 @@ Public Class frmMain
         ' The quotes keep the script path as one argument when the install folder contains spaces.
         ' Start does not wait, so the script runs on its own while the form stays usable. The
         ' other import buttons follow the same pattern.
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddGLAccounts.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "AddGLAccounts.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -231,7 +231,7 @@ Public Class frmMain
     Private Sub buttonGLTransactions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonGLTransactions.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "GLTransactions.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "GLTransactions.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -240,7 +240,7 @@ Public Class frmMain
     Private Sub buttonAPVendors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAPVendors.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddVendors.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "AddVendors.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -250,7 +250,7 @@ Public Class frmMain
     Private Sub buttonAPOpenItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAPOpenItems.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "APAddOpenItems.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "APAddOpenItems.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -260,7 +260,7 @@ Public Class frmMain
     Private Sub buttonARCustomers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonARCustomers.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddCustomers.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "AddCustomers.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -270,7 +270,7 @@ Public Class frmMain
     Private Sub buttonAROpenItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAROpenItems.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "ARAddOpenItems.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "ARAddOpenItems.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -280,7 +280,7 @@ Public Class frmMain
     Private Sub buttonIMItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonIMItems.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddInventory.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "AddInventory.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -290,7 +290,7 @@ Public Class frmMain
     Private Sub buttonIMCostLayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonIMCostLayers.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMCostLayers.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "IMCostLayers.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -300,7 +300,7 @@ Public Class frmMain
     Private Sub buttonIMBillOfMaterials_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonIMBillOfMaterials.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMBillOfMaterials.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "IMBillOfMaterials.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -309,7 +309,7 @@ Public Class frmMain
     Private Sub buttonIMMultiUOM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonIMMultiUOM.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "IMMultiUOM.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "IMMultiUOM.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
@@ -319,7 +319,7 @@ Public Class frmMain
     Private Sub buttonPREmployees_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonPREmployees.Click
         Dim myProcess As New Process
         myProcess.StartInfo.UseShellExecute = True
-        myProcess.StartInfo.Arguments = Chr(34) & AppDomain.CurrentDomain.BaseDirectory & "AddEmployees.vbs" & Chr(34)
+        myProcess.StartInfo.Arguments = ControlChars.Quote & AppDomain.CurrentDomain.BaseDirectory & "AddEmployees.vbs" & ControlChars.Quote
         myProcess.StartInfo.FileName = "wscript.exe"
         myProcess.Start()
         myProcess.Dispose()
