@@ -205,7 +205,7 @@ Public Class frmMain
         Application.Exit()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonViewTemplates.Click
+    Private Sub buttonViewTemplates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonViewTemplates.Click
         OpenFileDialog1.DefaultExt = "*.xls;*.xlsx"
         ' BaseDirectory ends with a path separator, so "templates" is appended directly to it.
         OpenFileDialog1.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory() & "templates"
